@@ -1,7 +1,6 @@
 Option Strict Off
 Option Explicit On
 
-Imports ElnetoInterfaceEngine.IModulePropAPI
 Imports ElnetoShared
 Imports ElnetoShared.CYSUtil
 
@@ -179,7 +178,7 @@ Partial Public Class UC1
         SetDirty()
     End Sub
 
-    Private Sub UserControl_Show()
+    Private Sub UserControl_Show() Handles Me.Load
         On Error GoTo Catch_Exception
 
         m_initializing = True
@@ -200,7 +199,7 @@ Catch_Exception:
 
     End Sub
 
-    Private Sub UserControl_Terminate()
+    Private Sub UserControl_Terminate() Handles Me.Disposed
         m_synchronizeFolderList = Nothing
         m_helpTexts = Nothing
         m_langStrings = Nothing
