@@ -109,7 +109,7 @@ Partial Public Class UC1
 
     End Sub
 
-    Private Sub frameIncomingFolder_MouseMove(ByRef Button As Short, ByRef Shift As Short, ByRef X As Single, ByRef Y As Single)
+    Private Sub frameIncomingFolder_MouseMove(ByVal eventSender As System.Object, ByVal eventArgs As System.Windows.Forms.MouseEventArgs) Handles frameIncomingFolder.MouseMove
         HandleMouseMove(frameIncomingFolder.Name)
 
     End Sub
@@ -136,7 +136,7 @@ Partial Public Class UC1
 
     End Sub
 
-    Private Sub frameFilterRules_MouseMove(ByRef Button As Short, ByRef Shift As Short, ByRef X As Single, ByRef Y As Single)
+    Private Sub frameFilterRules_MouseMove(ByVal eventSender As System.Object, ByVal eventArgs As System.Windows.Forms.MouseEventArgs) Handles frameFilterRules.MouseMove
         HandleMouseMove(frameFilterRules.Name)
 
     End Sub
@@ -203,6 +203,32 @@ Partial Public Class UC1
 
     Private Sub chkOnlySendWhenIdle_MouseMove(ByVal eventSender As System.Object, ByVal eventArgs As System.Windows.Forms.MouseEventArgs) Handles chkOnlySendWhenIdle.MouseMove
         HandleMouseMove((chkOnlySendWhenIdle.Name))
+
+    End Sub
+
+    ''' <summary>
+    ''' The controls on the other tabs share one handler, which passes the Name of the control that
+    ''' raised the event, as the handlers above do.
+    ''' </summary>
+    Private Sub Control_MouseMove(ByVal eventSender As System.Object, ByVal eventArgs As System.Windows.Forms.MouseEventArgs) Handles _
+        chkAlwaysSendInPlainText.MouseMove, chkBasicIMTranslationsWanted.MouseMove,
+        chkButtonsWanted.MouseMove, chkIncludeAttachments.MouseMove, chkMarkAsRead.MouseMove,
+        chkMaximumChunkSizeWanted.MouseMove, chkMinimumChunkSizeWanted.MouseMove,
+        chkMultipleChunksWanted.MouseMove, chkNeverSendBetween1.MouseMove, chkNeverSendBetween2.MouseMove,
+        chkOnlySendBetween1.MouseMove, chkOnlySendBetween2.MouseMove, chkOnlySendBetween3.MouseMove,
+        chkOnlySendBetween4.MouseMove, chkPromptForEmailAddresses.MouseMove, chkSendHighPriority.MouseMove,
+        chkTakeOutBasicWhiteSpace.MouseMove, chkTakeOutOriginalMessage.MouseMove, chkTakeOutVowels.MouseMove,
+        chkTakeOutWhiteSpace.MouseMove, chkUseFromAddressProxy.MouseMove, cmdApplyToSampleText.MouseMove,
+        cmdSelectAddress.MouseMove, dtNeverSendEndingAt1.MouseMove, dtNeverSendEndingAt2.MouseMove,
+        dtNeverSendStartingAt1.MouseMove, dtNeverSendStartingAt2.MouseMove, dtOnlySendEndingAt1.MouseMove,
+        dtOnlySendEndingAt2.MouseMove, dtOnlySendEndingAt3.MouseMove, dtOnlySendEndingAt4.MouseMove,
+        dtOnlySendStartingAt1.MouseMove, dtOnlySendStartingAt2.MouseMove, dtOnlySendStartingAt3.MouseMove,
+        dtOnlySendStartingAt4.MouseMove, frameRedirectToEmailAddress.MouseMove, frameShrinkOptions.MouseMove,
+        frameWhenToSend.MouseMove, lblPassword.MouseMove, lblSMTPServerName.MouseMove, lblUserName.MouseMove,
+        txtMaximumChunkSize.MouseMove, txtMinimumChunkSize.MouseMove, txtOriginalMessageMarker.MouseMove,
+        txtPassword.MouseMove, txtRedirectToEmailAddress.MouseMove, txtSMTPServerName.MouseMove,
+        txtSampleText.MouseMove, txtUserName.MouseMove
+        HandleMouseMove((eventSender.Name))
 
     End Sub
 #End Region
