@@ -207,7 +207,7 @@ Partial Public Class UC1
     End Sub
 
     ''' <summary>
-    ''' The controls on the other tabs share one handler, which passes the Name of the control that
+    ''' The controls without a handler of their own share this one, which passes the Name of the control that
     ''' raised the event, as the handlers above do.
     ''' </summary>
     Private Sub Control_MouseMove(ByVal eventSender As System.Object, ByVal eventArgs As System.Windows.Forms.MouseEventArgs) Handles _
