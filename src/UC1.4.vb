@@ -207,8 +207,8 @@ Partial Public Class UC1
     End Sub
 
     ''' <summary>
-    ''' The controls without a handler of their own share this one, which passes the Name of the control that
-    ''' raised the event, as the handlers above do.
+    ''' The controls without a handler of their own share this one, which passes the Name of the
+    ''' control that raised the event, as the handlers above do.
     ''' </summary>
     Private Sub Control_MouseMove(ByVal eventSender As System.Object, ByVal eventArgs As System.Windows.Forms.MouseEventArgs) Handles _
         chkAlwaysSendInPlainText.MouseMove, chkBasicIMTranslationsWanted.MouseMove,
