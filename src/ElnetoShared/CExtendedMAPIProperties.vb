@@ -1,3 +1,4 @@
+Imports System.Linq
 Imports Microsoft.Office.Interop
 
 Namespace Global.ElnetoShared
@@ -13,6 +14,7 @@ Namespace Global.ElnetoShared
         Public Function PickOutlookFolders(ByVal app As Outlook.Application, ByVal multi As Boolean, ByRef folders As Collection, ByVal prompt As String) As Boolean
             Dim all As New List(Of Outlook.MAPIFolder)
             Dim picked As New Collection
+            Dim current As List(Of String) = Keys(folders)
             AddFolders(app.Session.Folders, all)
 
             Using dialog As New Form, label As New Label, ok As New Button, cancel As New Button,
@@ -35,7 +37,7 @@ Namespace Global.ElnetoShared
 
                 For i As Integer = 0 To all.Count - 1
                     list.Items.Add(all(i).FolderPath)
-                    If IndexOf(folders, all(i).EntryID, all(i).StoreID) > 0 Then
+                    If current.Contains(all(i).StoreID & "|" & all(i).EntryID) Then
                         If multi Then
                             CType(list, CheckedListBox).SetItemChecked(i, True)
                         ElseIf list.SelectedIndex < 0 Then
@@ -50,14 +52,7 @@ Namespace Global.ElnetoShared
                 Next
             End Using
 
-            If picked.Count = 0 AndAlso Not multi Then Return False
-            If folders IsNot Nothing AndAlso folders.Count = picked.Count Then
-                Dim same As Boolean = True
-                For i As Integer = 1 To picked.Count
-                    same = same AndAlso IndexOf(folders, picked(i).EntryId, picked(i).StoreId) = i
-                Next
-                If same Then Return False
-            End If
+            If (picked.Count = 0 AndAlso Not multi) OrElse Keys(picked).SequenceEqual(current) Then Return False
             folders = picked
             Return True
         End Function
@@ -69,13 +64,14 @@ Namespace Global.ElnetoShared
             Next
         End Sub
 
-        ' The 1-based place of the folder in the list, or 0 when it is not there.
-        Private Shared Function IndexOf(ByVal folders As Collection, ByVal entryId As String, ByVal storeId As String) As Integer
-            If folders Is Nothing Then Return 0
-            For i As Integer = 1 To folders.Count
-                If folders(i).EntryId = entryId AndAlso folders(i).StoreId = storeId Then Return i
+        ' Each folder of the list as "StoreId|EntryId", in order.
+        Private Shared Function Keys(ByVal folders As Collection) As List(Of String)
+            Dim result As New List(Of String)
+            If folders Is Nothing Then Return result
+            For Each folder As CFolder In folders
+                result.Add(folder.StoreId & "|" & folder.EntryId)
             Next
-            Return 0
+            Return result
         End Function
 
     End Class

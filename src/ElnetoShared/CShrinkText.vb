@@ -26,9 +26,8 @@ Namespace Global.ElnetoShared
             {"are", "r"}, {"for", "4"}, {"to", "2"}, {"be", "b"}, {"and", "&"}, {"with", "w/"}}
 
         Public Function Execute(ByVal text As String) As String
-            Dim at As Integer
             If TakeOutOriginalMessage AndAlso OriginalMessageMarker <> "" Then
-                at = text.IndexOf(OriginalMessageMarker, StringComparison.OrdinalIgnoreCase)
+                Dim at As Integer = text.IndexOf(OriginalMessageMarker, StringComparison.OrdinalIgnoreCase)
                 If at >= 0 Then text = text.Substring(0, at)
             End If
             If BasicIMTranslationsWanted Then
