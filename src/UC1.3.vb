@@ -291,6 +291,8 @@ Partial Public Class UC1
 ERROR_HANDLER:
         ' The message names the last progress marker reached, not the failing statement.
         localError = "Error occurred at line " & CStr(iLineNumber) & ".  Reason: " & Err.Description
+        vsIndexTab1.ResumeLayout(True)
+        m_initializing = False
         ElnetoShared.CYSUtil.YSUtil_MsgBox(localError, 0, "EmailRedirect.LoadValues")
 
     End Sub

@@ -52,8 +52,11 @@ Public Class PageTests
 
         Save("SendWithHighPriority", "maybe")
         Dim messages As New List(Of String)
-        Open(messages:=messages)
+        Dim failed As HostForm = Open(messages:=messages)
         Assert.Contains(messages, Function(m) m.Contains("Error occurred at line 26"))
+        Assert.Contains(Answering(Sub() failed.Page.LoadValues()), Function(m) m.Contains("Error occurred at line 26"))
+        Find(Of CheckBox)(failed, "chkIncludeAttachments").CheckState = CheckState.Checked
+        Assert.True(failed.Page.Dirty)
     End Sub
 
     <Fact>
