@@ -96,6 +96,7 @@ ErrorHandler:
     End Sub
 
     Private Sub cmdChooseMultiFolder_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles cmdChooseMultiFolder.Click
+        On Error GoTo ErrorHandler
         Dim oApp As Microsoft.Office.Interop.Outlook.Application
         Dim bChanged As Boolean
         Dim oMAPI As ElnetoShared.CExtendedMAPIProperties
@@ -142,6 +143,11 @@ ErrorHandler:
         End If
 
         oApp = Nothing
+        Exit Sub
+
+ErrorHandler: 
+
+        ElnetoShared.CYSUtil.YSUtil_MsgBox("Error occurred.  Reason: " & Err.Description, 0, "EmailRedirect.ChooseMultiFolderClick")
     End Sub
 
     Private Sub cmdChooseSingleFolder_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles cmdChooseSingleFolder.Click

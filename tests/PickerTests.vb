@@ -47,6 +47,9 @@ Public Class PickerTests
             Answering(Sub() Find(Of C1Button)(host, "cmdChooseMultiFolder").PerformClick(), Pressing(DialogResult.Cancel))
             Assert.Equal({"Archive", "Inbox", "Work"}, Folders(host))
             Assert.Equal({"Archive", "Inbox", "Work"}, Folders(Open(store)))
+            Dim noOutlook As HostForm = Open()
+            Assert.StartsWith("EmailRedirect.ChooseMultiFolderClick: Error occurred.", Answering(Sub() Find(Of C1Button)(noOutlook, "cmdChooseMultiFolder").PerformClick()).Single())
+            Assert.Equal({"Archive", "Inbox", "Work"}, Folders(noOutlook))
         Finally
             Directory.Delete(store, True)
         End Try
