@@ -383,7 +383,6 @@ ErrorHandler:
             End If
             oSafeRecipients = Nothing
         End If
-        ' Cleanup runs only on the normal path. An error jumps straight to the handler.
         oMAPIUtils.Cleanup()
         oMAPIUtils = Nothing
 
@@ -392,6 +391,8 @@ ErrorHandler:
 
 ErrorHandler: 
 
+        m_inToClick = False
+        If Not oMAPIUtils Is Nothing Then oMAPIUtils.Cleanup()
         ElnetoShared.CYSUtil.YSUtil_MsgBox("Error occurred.  Reason: " & Err.Description, MsgBoxResult.Ok, "EmailRedirect.cmdSelectAddress")
     End Sub
 
