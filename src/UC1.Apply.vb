@@ -15,29 +15,27 @@ Partial Public Class UC1
             Exit Sub
         End If
 
-        Dim temp_string As String
-        Dim proxyObj As CShrinkText = New CShrinkText
+        Dim shrinker As CShrinkText = New CShrinkText
         If chkTakeOutBasicWhiteSpace.CheckState = System.Windows.Forms.CheckState.Checked Then
-            proxyObj.TakeOutBasicWhiteSpace = True
+            shrinker.TakeOutBasicWhiteSpace = True
         End If
         If chkTakeOutWhiteSpace.CheckState = System.Windows.Forms.CheckState.Checked Then
-            proxyObj.TakeOutWhiteSpace = True
+            shrinker.TakeOutWhiteSpace = True
         End If
         If chkTakeOutVowels.CheckState = System.Windows.Forms.CheckState.Checked Then
-            proxyObj.TakeOutVowels = True
+            shrinker.TakeOutVowels = True
         End If
         If chkTakeOutOriginalMessage.CheckState = System.Windows.Forms.CheckState.Checked Then
-            proxyObj.TakeOutOriginalMessage = True
-            proxyObj.OriginalMessageMarker = txtOriginalMessageMarker.Text
+            shrinker.TakeOutOriginalMessage = True
+            shrinker.OriginalMessageMarker = txtOriginalMessageMarker.Text
         End If
         If chkBasicIMTranslationsWanted.CheckState = System.Windows.Forms.CheckState.Checked Then
-            proxyObj.BasicIMTranslationsWanted = True
+            shrinker.BasicIMTranslationsWanted = True
         End If
 
         m_savedText = txtSampleText.Text
-        temp_string = proxyObj.Execute(txtSampleText.Text)
-        txtSampleText.Text = temp_string
-        proxyObj = Nothing
+        txtSampleText.Text = shrinker.Execute(txtSampleText.Text)
+        shrinker = Nothing
 
         cmdApplyToSampleText.Text = "Reset"
     End Sub
@@ -237,7 +235,6 @@ Catch_Exception:
 
     Public Sub Apply() Implements ElnetoInterfaceEngine.IModulePropAPI.Apply
         Dim cEncrypt As CEncryption
-        Dim tempString As String
         Dim doSave As Boolean
 
         doSave = True
@@ -313,8 +310,7 @@ Catch_Exception:
 
             SaveSetting(YSUtil_GetAppTitle(), m_section, "SMTPUserName", txtUserName.Text)
             cEncrypt = New CEncryption
-            tempString = cEncrypt.Encrypt(CObj(txtPassword.Text), CObj(13))
-            SaveSetting(YSUtil_GetAppTitle(), m_section, "SMTPPassword", tempString)
+            SaveSetting(YSUtil_GetAppTitle(), m_section, "SMTPPassword", cEncrypt.Encrypt(txtPassword.Text, 13))
             cEncrypt = Nothing
 
             SaveSetting(YSUtil_GetAppTitle(), m_section, "SMTPMailServer", txtSMTPServerName.Text)

@@ -17,10 +17,7 @@ Partial Public Class UC1
         ' Any failure before the first update is reported as 8.
         Dim iLineNumber As Integer = 8
 
-        Dim raw As String
-        Dim decrypted As String
-
-        Dim enigma As ElnetoShared.CEncryption
+        Dim cEncrypt As ElnetoShared.CEncryption
 
         Dim localError As String
 
@@ -153,11 +150,9 @@ Partial Public Class UC1
         txtUserName.Text = VB.GetSetting(ElnetoShared.CYSUtil.YSUtil_GetAppTitle(), m_section, "SMTPUserName", "")
 
         ' SMTPPassword is stored encrypted, and only the decrypted text is put into txtPassword.
-        enigma = New ElnetoShared.CEncryption
-        raw = VB.GetSetting(ElnetoShared.CYSUtil.YSUtil_GetAppTitle(), m_section, "SMTPPassword", "")
-        decrypted = CStr(enigma.Decrypt(raw, 13))
-        txtPassword.Text = decrypted
-        enigma = Nothing
+        cEncrypt = New ElnetoShared.CEncryption
+        txtPassword.Text = cEncrypt.Decrypt(VB.GetSetting(ElnetoShared.CYSUtil.YSUtil_GetAppTitle(), m_section, "SMTPPassword", ""), 13)
+        cEncrypt = Nothing
 
         txtSMTPServerName.Text = VB.GetSetting(ElnetoShared.CYSUtil.YSUtil_GetAppTitle(), m_section, "SMTPMailServer", "")
         ' With no saved port, the standard SMTP port 25 is shown.

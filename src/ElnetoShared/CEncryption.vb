@@ -6,21 +6,20 @@ Namespace Global.ElnetoShared
     ''' </summary>
     Public Class CEncryption
 
-        Public Function Encrypt(ByVal text As Object, ByVal key As Object) As String
-            Dim state As Long = CLng(key)
+        Public Function Encrypt(ByVal text As String, ByVal key As Integer) As String
+            Dim state As Long = key
             Dim result As New System.Text.StringBuilder
-            For Each c As Char In CStr(text)
+            For Each c As Char In text
                 result.Append((AscW(c) Xor NextMask(state)).ToString("X4"))
             Next
             Return result.ToString()
         End Function
 
-        Public Function Decrypt(ByVal text As Object, ByVal key As Object) As String
-            Dim state As Long = CLng(key)
-            Dim source As String = CStr(text)
+        Public Function Decrypt(ByVal text As String, ByVal key As Integer) As String
+            Dim state As Long = key
             Dim result As New System.Text.StringBuilder
-            For i As Integer = 0 To source.Length - 4 Step 4
-                result.Append(ChrW(Convert.ToInt32(source.Substring(i, 4), 16) Xor NextMask(state)))
+            For i As Integer = 0 To text.Length - 4 Step 4
+                result.Append(ChrW(Convert.ToInt32(text.Substring(i, 4), 16) Xor NextMask(state)))
             Next
             Return result.ToString()
         End Function
