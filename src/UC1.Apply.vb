@@ -336,7 +336,7 @@ Catch_Exception:
 
             If dtOnlySendStartingAt1.Value > dtOnlySendEndingAt1.Value Then
                 MsgBox("Warning: The ending time cannot be before the start time.", MsgBoxStyle.OkOnly, m_friendlyName)
-                SaveSetting(YSUtil_GetAppTitle(), m_section, "OnlySendBetween1", 0)
+                SaveSetting(YSUtil_GetAppTitle(), m_section, "OnlySendBetween1", System.Windows.Forms.CheckState.Unchecked)
             Else
                 SaveSetting(YSUtil_GetAppTitle(), m_section, "OnlySendBetween1", chkOnlySendBetween1.CheckState)
                 SaveSetting(YSUtil_GetAppTitle(), m_section, "OnlySendStartingAt1", dtOnlySendStartingAt1.Value.ToString)
@@ -344,7 +344,7 @@ Catch_Exception:
             End If
             If dtOnlySendStartingAt2.Value > dtOnlySendEndingAt2.Value Then
                 MsgBox("Warning: The ending time cannot be before the start time.", MsgBoxStyle.OkOnly, m_friendlyName)
-                SaveSetting(YSUtil_GetAppTitle(), m_section, "OnlySendBetween2", 0)
+                SaveSetting(YSUtil_GetAppTitle(), m_section, "OnlySendBetween2", System.Windows.Forms.CheckState.Unchecked)
             Else
                 SaveSetting(YSUtil_GetAppTitle(), m_section, "OnlySendBetween2", chkOnlySendBetween2.CheckState)
                 SaveSetting(YSUtil_GetAppTitle(), m_section, "OnlySendStartingAt2", dtOnlySendStartingAt2.Value.ToString)
@@ -352,7 +352,7 @@ Catch_Exception:
             End If
             If dtOnlySendStartingAt3.Value > dtOnlySendEndingAt3.Value Then
                 MsgBox("Warning: The ending time cannot be before the start time.", MsgBoxStyle.OkOnly, m_friendlyName)
-                SaveSetting(YSUtil_GetAppTitle(), m_section, "OnlySendBetween3", 0)
+                SaveSetting(YSUtil_GetAppTitle(), m_section, "OnlySendBetween3", System.Windows.Forms.CheckState.Unchecked)
             Else
                 SaveSetting(YSUtil_GetAppTitle(), m_section, "OnlySendBetween3", chkOnlySendBetween3.CheckState)
                 SaveSetting(YSUtil_GetAppTitle(), m_section, "OnlySendStartingAt3", dtOnlySendStartingAt3.Value.ToString)
@@ -360,7 +360,7 @@ Catch_Exception:
             End If
             If dtOnlySendStartingAt4.Value > dtOnlySendEndingAt4.Value Then
                 MsgBox("Warning: The ending time cannot be before the start time.", MsgBoxStyle.OkOnly, m_friendlyName)
-                SaveSetting(YSUtil_GetAppTitle(), m_section, "OnlySendBetween4", 0)
+                SaveSetting(YSUtil_GetAppTitle(), m_section, "OnlySendBetween4", System.Windows.Forms.CheckState.Unchecked)
             Else
                 SaveSetting(YSUtil_GetAppTitle(), m_section, "OnlySendBetween4", chkOnlySendBetween4.CheckState)
                 SaveSetting(YSUtil_GetAppTitle(), m_section, "OnlySendStartingAt4", dtOnlySendStartingAt4.Value.ToString)
@@ -369,7 +369,7 @@ Catch_Exception:
 
             If dtNeverSendStartingAt1.Value > dtNeverSendEndingAt1.Value Then
                 MsgBox("Warning: The ending time cannot be before the start time.", MsgBoxStyle.OkOnly, m_friendlyName)
-                SaveSetting(YSUtil_GetAppTitle(), m_section, "NeverSendBetween1", 0)
+                SaveSetting(YSUtil_GetAppTitle(), m_section, "NeverSendBetween1", System.Windows.Forms.CheckState.Unchecked)
             Else
                 SaveSetting(YSUtil_GetAppTitle(), m_section, "NeverSendBetween1", chkNeverSendBetween1.CheckState)
                 SaveSetting(YSUtil_GetAppTitle(), m_section, "NeverSendStartingAt1", dtNeverSendStartingAt1.Value.ToString)
@@ -377,7 +377,7 @@ Catch_Exception:
             End If
             If dtNeverSendStartingAt2.Value > dtNeverSendEndingAt2.Value Then
                 MsgBox("Warning: The ending time cannot be before the start time.", MsgBoxStyle.OkOnly, m_friendlyName)
-                SaveSetting(YSUtil_GetAppTitle(), m_section, "NeverSendBetween2", 0)
+                SaveSetting(YSUtil_GetAppTitle(), m_section, "NeverSendBetween2", System.Windows.Forms.CheckState.Unchecked)
             Else
                 SaveSetting(YSUtil_GetAppTitle(), m_section, "NeverSendBetween2", chkNeverSendBetween2.CheckState)
                 SaveSetting(YSUtil_GetAppTitle(), m_section, "NeverSendStartingAt2", dtNeverSendStartingAt2.Value.ToString)

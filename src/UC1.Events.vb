@@ -147,7 +147,7 @@ ErrorHandler:
 
 ErrorHandler: 
 
-        ElnetoShared.CYSUtil.YSUtil_MsgBox("Error occurred.  Reason: " & Err.Description, 0, "EmailRedirect.ChooseMultiFolderClick")
+        ElnetoShared.CYSUtil.YSUtil_MsgBox("Error occurred.  Reason: " & Err.Description, MsgBoxStyle.OkOnly, "EmailRedirect.ChooseMultiFolderClick")
     End Sub
 
     Private Sub cmdChooseSingleFolder_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles cmdChooseSingleFolder.Click
@@ -194,7 +194,7 @@ ErrorHandler:
 
         ' The caption names the single-folder handler so that an error message can be traced to
         ' it.
-        ElnetoShared.CYSUtil.YSUtil_MsgBox("Error occurred.  Reason: " & Err.Description, 0, "EmailRedirect.ChooseSingleFolderClick")
+        ElnetoShared.CYSUtil.YSUtil_MsgBox("Error occurred.  Reason: " & Err.Description, MsgBoxStyle.OkOnly, "EmailRedirect.ChooseSingleFolderClick")
     End Sub
 
     Private Sub chkForwardBySubject_CheckStateChanged(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles chkForwardBySubject.CheckStateChanged

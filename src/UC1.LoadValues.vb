@@ -288,7 +288,7 @@ ERROR_HANDLER:
         localError = "Error occurred at line " & CStr(iLineNumber) & ".  Reason: " & Err.Description
         vsIndexTab1.ResumeLayout(True)
         m_initializing = False
-        ElnetoShared.CYSUtil.YSUtil_MsgBox(localError, 0, "EmailRedirect.LoadValues")
+        ElnetoShared.CYSUtil.YSUtil_MsgBox(localError, MsgBoxStyle.OkOnly, "EmailRedirect.LoadValues")
 
     End Sub
 
