@@ -218,9 +218,9 @@ Catch_Exception:
         Set(ByVal Value As Boolean)
 
             'set this control and all its members that match
-            Dim Object1 As Object
-            For Each Object1 In Me.Controls()
-                Object1.Enabled = Value
+            Dim childControl As Object
+            For Each childControl In Me.Controls()
+                childControl.Enabled = Value
             Next
 
             'above just forcibly set everything to match enabled, but

@@ -49,14 +49,12 @@ ErrorHandler:
 
     Private Sub chkOnlySendWhenIdle_CheckStateChanged(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles chkOnlySendWhenIdle.CheckStateChanged
         Dim oProcesses As ElnetoShared.CProcessList
-        Dim sps As Boolean
         If m_initializing = False Then
             If chkOnlySendWhenIdle.CheckState = System.Windows.Forms.CheckState.Checked Then
                 oProcesses = New ElnetoShared.CProcessList
                 ' Idle sending depends on an active screen saver. Without one, the box is
                 ' unchecked again.
-                sps = oProcesses.IsScreenSaveActive
-                If sps = False Then
+                If oProcesses.IsScreenSaveActive = False Then
                     'This feature requires that you enable your screen saver.  You can enable it by right
                     'clicking in the background area of your desktop, then select Properties,
                     'then Screen Saver.  Choose one, then come back and re-enable this feature.
@@ -104,7 +102,7 @@ ErrorHandler:
         Dim sEID As String
         Dim sSID As String
         Dim i As Integer
-        Dim sFn As String
+        Dim sPrompt As String
 
         'UPGRADE_WARNING: Couldn't resolve default property of object m_host.OutlookApplication. Click for more: 'ms-help://MS.VSCC.10/commoner/redir/redirect.htm?keyword="6A50421D-15FE-4896-8A1B-2EC21E9037B2"'
         oApp = m_host.OutlookApplication
@@ -113,12 +111,12 @@ ErrorHandler:
 
         ' The folder-picker help text is taken from m_langStrings, so the picker shows it in the
         ' current language.
-        sFn = ElnetoShared.CYSUtil.YSUtil_GetHelpForControl(m_langStrings, 72)
+        sPrompt = ElnetoShared.CYSUtil.YSUtil_GetHelpForControl(m_langStrings, 72)
 
         ' The True argument is the only difference from cmdChooseSingleFolder_Click, which passes
         ' False. The picker fills m_synchronizeFolderList directly, and the return value tells
         ' whether anything changed.
-        bChanged = oMAPI.PickOutlookFolders(oApp, True, m_synchronizeFolderList, sFn)
+        bChanged = oMAPI.PickOutlookFolders(oApp, True, m_synchronizeFolderList, sPrompt)
         oMAPI = Nothing
 
         If bChanged = True Then
@@ -159,16 +157,16 @@ ErrorHandler:
         Dim sEID As String
         Dim sSID As String
         Dim i As Integer
-        Dim sFn As String
+        Dim sPrompt As String
 
         'UPGRADE_WARNING: Couldn't resolve default property of object m_host.OutlookApplication. Click for more: 'ms-help://MS.VSCC.10/commoner/redir/redirect.htm?keyword="6A50421D-15FE-4896-8A1B-2EC21E9037B2"'
         oApp = m_host.OutlookApplication
 
         oMAPI = New ElnetoShared.CExtendedMAPIProperties
 
-        sFn = ElnetoShared.CYSUtil.YSUtil_GetHelpForControl(m_langStrings, 72)
+        sPrompt = ElnetoShared.CYSUtil.YSUtil_GetHelpForControl(m_langStrings, 72)
 
-        bChanged = oMAPI.PickOutlookFolders(oApp, False, m_synchronizeFolderList, sFn)
+        bChanged = oMAPI.PickOutlookFolders(oApp, False, m_synchronizeFolderList, sPrompt)
         oMAPI = Nothing
 
         If bChanged = True Then
@@ -321,9 +319,10 @@ ErrorHandler:
 
     Private Sub txtRedirectToEmailAddress_TextChanged(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles txtRedirectToEmailAddress.TextChanged
         ' The Tag holds the raw addresses that match the display names in Text. Typing by hand
-        ' clears it so Tag cannot keep addresses the user has edited away. The m_inToClick check
-        ' keeps the address picker's own Text assignment from wiping the Tag it is about to write.
-        If m_initializing = False And m_inToClick = False Then
+        ' clears it so Tag cannot keep addresses the user has edited away. The
+        ' m_inSelectAddressClick check keeps the address picker's own Text assignment from wiping
+        ' the Tag it is about to write.
+        If m_initializing = False And m_inSelectAddressClick = False Then
             txtRedirectToEmailAddress.Tag = ""
         End If
         SetDirty()
@@ -343,7 +342,7 @@ ErrorHandler:
 
         ' This must be set before Text is assigned, because that assignment raises
         ' txtRedirectToEmailAddress_TextChanged.
-        m_inToClick = True
+        m_inSelectAddressClick = True
 
         oMAPIUtils = CreateObject("SSOutlook.SSMAPIUtils")
         oSafeRecipients = oMAPIUtils.AddressBook(, "Select 'To' Addresses",,, 1, "To",,,)
@@ -386,12 +385,12 @@ ErrorHandler:
         oMAPIUtils.Cleanup()
         oMAPIUtils = Nothing
 
-        m_inToClick = False
+        m_inSelectAddressClick = False
         Exit Sub
 
 ErrorHandler: 
 
-        m_inToClick = False
+        m_inSelectAddressClick = False
         If Not oMAPIUtils Is Nothing Then oMAPIUtils.Cleanup()
         ElnetoShared.CYSUtil.YSUtil_MsgBox("Error occurred.  Reason: " & Err.Description, MsgBoxResult.Ok, "EmailRedirect.cmdSelectAddress")
     End Sub

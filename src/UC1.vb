@@ -36,7 +36,7 @@ Partial Public Class UC1
     Private m_helpTexts As Collection
     Private m_langStrings As Collection
 
-    Private m_inToClick As Boolean
+    Private m_inSelectAddressClick As Boolean
     ''' <summary>
     ''' Same Collection rules as above: 1-based indexes, case-insensitive keys, and an error on a
     ''' duplicate key.
