@@ -78,10 +78,10 @@ Partial Public Class UC1
         iFolderCount = CInt(VB.GetSetting(ElnetoShared.CYSUtil.YSUtil_GetAppTitle(), m_section, "FolderCount", "0"))
         m_synchronizeFolderList = New VB.Collection
         For i = 1 To iFolderCount
-            folderName = VB.GetSetting(ElnetoShared.CYSUtil.YSUtil_GetAppTitle(), m_section, "FolderName" & CStr(i), "Not Found")
+            folderName = VB.GetSetting(ElnetoShared.CYSUtil.YSUtil_GetAppTitle(), m_section, "FolderName" & i, "Not Found")
             If folderName <> "Not Found" Then
-                entryId = VB.GetSetting(ElnetoShared.CYSUtil.YSUtil_GetAppTitle(), m_section, "FolderEntryId" & CStr(i), "Not Found")
-                storeId = VB.GetSetting(ElnetoShared.CYSUtil.YSUtil_GetAppTitle(), m_section, "FolderStoreId" & CStr(i), "Not Found")
+                entryId = VB.GetSetting(ElnetoShared.CYSUtil.YSUtil_GetAppTitle(), m_section, "FolderEntryId" & i, "Not Found")
+                storeId = VB.GetSetting(ElnetoShared.CYSUtil.YSUtil_GetAppTitle(), m_section, "FolderStoreId" & i, "Not Found")
 
                 If entryId <> "Not Found" Then
                     ' lstFolderName and m_synchronizeFolderList are filled together, so the list
