@@ -9,21 +9,21 @@ Namespace Global.Redemption
     Public Class MAPIUtils
 
         ''' <summary>
-        ''' Shows the address book under the given window title, with fieldLabel before the entry
+        ''' Shows the address book under the given window title, with toLabel before the entry
         ''' field. OK gives the recipients in entry order, Cancel gives Nothing. The other
         ''' arguments are taken and not used.
         ''' </summary>
         Public Function AddressBook(Optional ByVal recipients As Object = Nothing, Optional ByVal title As String = "",
-                                    Optional ByVal option3 As Object = Nothing, Optional ByVal option4 As Object = Nothing,
-                                    Optional ByVal fieldCount As Integer = 1, Optional ByVal fieldLabel As String = "",
-                                    Optional ByVal option7 As Object = Nothing, Optional ByVal option8 As Object = Nothing,
-                                    Optional ByVal option9 As Object = Nothing) As SafeRecipients
+                                    Optional ByVal oneAddress As Object = Nothing, Optional ByVal forceResolution As Object = Nothing,
+                                    Optional ByVal recipLists As Integer = 1, Optional ByVal toLabel As String = "",
+                                    Optional ByVal ccLabel As Object = Nothing, Optional ByVal bccLabel As Object = Nothing,
+                                    Optional ByVal parentWindow As Object = Nothing) As SafeRecipients
             Using dialog As New Form, entry As New TextBox, label As New Label, ok As New Button, cancel As New Button
                 dialog.Text = title
                 dialog.ClientSize = New Size(360, 80)
                 dialog.FormBorderStyle = FormBorderStyle.FixedDialog
                 label.SetBounds(8, 12, 40, 20)
-                label.Text = fieldLabel
+                label.Text = toLabel
                 entry.SetBounds(52, 10, 300, 20)
                 ok.SetBounds(196, 44, 75, 24)
                 ok.Text = "OK"
