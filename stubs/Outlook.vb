@@ -39,12 +39,6 @@ Namespace Global.Microsoft.Office.Interop.Outlook
             Next
         End Sub
 
-        Public ReadOnly Property Count As Integer
-            Get
-                Return m_folders.Count
-            End Get
-        End Property
-
         Public Function GetEnumerator() As IEnumerator(Of MAPIFolder) Implements IEnumerable(Of MAPIFolder).GetEnumerator
             Return m_folders.GetEnumerator()
         End Function
